@@ -131,6 +131,7 @@ Public Class Form1
           fromOpenFlag = True
           txtEdit.Text = rtnLine
           updateFilePath = args(1)
+          fromOpenFlag = False
         End If
       End If
     End If
@@ -359,6 +360,7 @@ Public Class Form1
 
   Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
     selectUpdate()
+    changeCaption()
   End Sub
 
   Private Sub btnCopy_Click(sender As Object, e As EventArgs) Handles btnCopy.Click

@@ -62,4 +62,19 @@ Module moduleEditor
         Return System.IO.File.Exists(pPath)
     End Function
 
+    ''' <summary>
+    ''' 命令挿入ダイアログの入力欄に空欄があれば知らせる。
+    ''' </summary>
+    ''' <param name="pBoxes">調べる入力欄</param>
+    ''' <returns>空欄があればTrue</returns>
+    Public Function isEmptyInput(ByVal ParamArray pBoxes() As TextBox) As Boolean
+        For Each box As TextBox In pBoxes
+            If box.Text = "" Then
+                MsgBox("入力されていない項目があります", MsgBoxStyle.Exclamation)
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
 End Module
