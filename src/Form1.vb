@@ -92,13 +92,16 @@ Public Class Form1
       ret = MsgBox("現在作業中の内容は変更されています。" & vbCrLf _
       & "変更内容を保存しますか？", _
     MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
-      ' No skips saving and goes on to clear the document.
+      ' No skips saving and goes on to clear the document; a save that is cancelled or fails keeps it.
       If ret = vbCancel Then
         Exit Sub
       End If
       If ret = vbYes Then
         '上書き保存
         selectUpdate()
+        If updateFlag Then
+          Exit Sub
+        End If
       End If
     End If
     '新規用の初期化
@@ -191,8 +194,9 @@ Public Class Form1
         e.Cancel = True
       Else
         If ret = vbYes Then
-          '上書き保存
+          '上書き保存（保存できなければ閉じない）
           selectUpdate()
+          e.Cancel = updateFlag
         End If
       End If
     End If
@@ -254,7 +258,8 @@ Public Class Form1
     ret = InputBox("検索する文字列は？")
     Dim srchLen As Integer = Len(ret)
 
-    Dim srchIndex As Integer = txtEdit.Find(ret)
+    ' An empty word counts as a miss.
+    Dim srchIndex As Integer = If(ret = "", -1, txtEdit.Find(ret))
     If srchIndex > -1 Then
       txtEdit.SelectionStart = srchIndex
       txtEdit.SelectionLength = srchLen
@@ -270,11 +275,11 @@ Public Class Form1
   End Sub
 
   Sub selectSearchNext()
-    ' This uses the word saved by the last successful search, not the input box.
+    ' This uses the word saved by the last successful search, not the input box; before any, it is a miss.
     Dim srchLen As Integer = Len(saveSearchWord)
 
     ' An end position of -1 searches to the end of the text.
-    Dim srchIndex As Integer = txtEdit.Find(saveSearchWord, searchStartIndex, -1, RichTextBoxFinds.None)
+    Dim srchIndex As Integer = If(saveSearchWord = "", -1, txtEdit.Find(saveSearchWord, searchStartIndex, -1, RichTextBoxFinds.None))
     If srchIndex > -1 Then
       txtEdit.SelectionStart = srchIndex
       txtEdit.SelectionLength = srchLen
@@ -421,11 +426,14 @@ Public Class Form1
     dlgFont.AllowVectorFonts = True
     '' フォントダイアログで選択されたフォントと色をテキストに反映します
     If (dlgFont.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
-      ' This guards against a TextChanged raised by the font change being counted as an edit.
+      ' This guards against a TextChanged raised by the font change being counted as an edit, and
+      ' puts back the modified flag that such a TextChanged clears.
+      Dim saveUpdateFlag As Boolean = updateFlag
       fromOpenFlag = True
       txtEdit.Font = dlgFont.Font
       txtEdit.ForeColor = dlgFont.Color
       fromOpenFlag = False
+      updateFlag = saveUpdateFlag
     End If
 
   End Sub

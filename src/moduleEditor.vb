@@ -18,10 +18,10 @@ Module moduleEditor
         ret = False
         Try
             ' Decodes as UTF-8 unless a byte order mark names another encoding.
-            Dim objReader As New System.IO.StreamReader(pPath)
-            objBuff = objReader.ReadToEnd()
-            rText = objBuff
-            objReader.Close()
+            Using objReader As New System.IO.StreamReader(pPath)
+                objBuff = objReader.ReadToEnd()
+                rText = objBuff
+            End Using
         Catch ex As Exception
             ' Failure returns True and success returns False, the reverse of a usual success flag;
             ' rText keeps its prior value on failure.
@@ -37,15 +37,14 @@ Module moduleEditor
     ''' <returns>処理に成功するとFalse</returns>
     Public Function saveTextFile(ByVal pPath As String) As Boolean
         Dim ret As Boolean
-        Dim objWriter As System.IO.StreamWriter
 
         ret = False
         Try
             ' This constructor overwrites an existing file and writes UTF-8 without a byte order
-            ' mark.
-            objWriter = New System.IO.StreamWriter(pPath)
-            objWriter.Write(Form1.txtEdit.Text)
-            objWriter.Close()
+            ' mark. Using closes the file on the error path too.
+            Using objWriter As New System.IO.StreamWriter(pPath)
+                objWriter.Write(Form1.txtEdit.Text)
+            End Using
         Catch ex As Exception
             ' Any exception, such as a missing folder or denied access, returns True.
             ret = True

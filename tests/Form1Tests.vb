@@ -114,6 +114,12 @@ Public Class Form1Tests
     Assert.Empty(steps)
     Assert.Equal("abc", form.txtEdit.Text)
 
+    '保存しますか? で「はい」の後、保存ダイアログを取り消せば消さない
+    steps = Answer(Reply(DialogResult.Yes), Reply(DialogResult.Cancel), Reply(DialogResult.OK))
+    form.btnNewFile.PerformClick()
+    Assert.Empty(steps)
+    Assert.Equal("abc", form.txtEdit.Text)
+
     Answer(Reply(DialogResult.No))
     form.mnuNewDocument.PerformClick()
     Assert.Equal("", form.txtEdit.Text)
@@ -189,11 +195,17 @@ Public Class Form1Tests
   <Fact>
   Public Sub QuitOffersToSaveAndWritesTheFontSettings()
     Dim ini As String = Application.StartupPath & "\USEditor.ini"
-    updateFilePath = NewPath()
+    updateFilePath = IO.Path.Combine(NewPath(), "missing.cs")
     Edit("abc")
     Dim handle As IntPtr = form.Handle
-    Dim steps = Answer(Reply(DialogResult.Yes))
+    Dim steps = Answer(Reply(DialogResult.Yes), Reply(DialogResult.OK))
     Try
+      '保存に失敗すれば閉じない
+      form.mnuQuit.PerformClick()
+      Assert.Empty(steps)
+      Assert.False(form.IsDisposed)
+      updateFilePath = NewPath()
+      steps = Answer(Reply(DialogResult.Yes))
       form.mnuQuit.PerformClick()
       Assert.Empty(steps)
       Assert.Equal("abc", IO.File.ReadAllText(updateFilePath))
@@ -260,16 +272,23 @@ Public Class Form1Tests
     Dim steps = Answer(Typed("z"), Reply(DialogResult.OK))
     form.mnuFind.PerformClick()
     Assert.Empty(steps)
+    steps = Answer(Typed(""), Reply(DialogResult.OK))
+    form.btnFind.PerformClick()
+    Assert.Empty(steps)
   End Sub
 
   <Fact>
   Public Sub FindNextGoesOnThenWrapsToTheTop()
     Edit("x x")
+    '検索の前でも落ちずに「見つかりませんでした」
+    Dim steps = Answer(Reply(DialogResult.OK))
+    form.btnFindNext.PerformClick()
+    Assert.Empty(steps)
     Answer(Typed("x"))
     form.mnuFind.PerformClick()
     form.btnFindNext.PerformClick()
     Assert.Equal(2, form.txtEdit.SelectionStart)
-    Dim steps = Answer(Reply(DialogResult.OK))
+    steps = Answer(Reply(DialogResult.OK))
     form.mnuNextFind.PerformClick()
     Assert.Empty(steps)
     form.mnuNextFind.PerformClick()
