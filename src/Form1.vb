@@ -88,10 +88,9 @@ Public Class Form1
   Sub selectNewDocument()
     If updateFlag Then
       Dim ret As MsgBoxResult
-      ' OkCancel (1) Or YesNoCancel (3) gives 3, so the box shows Yes, No and Cancel.
       ret = MsgBox("現在作業中の内容は変更されています。" & vbCrLf _
       & "変更内容を保存しますか？", _
-    MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
+    MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
       ' No skips saving and goes on to clear the document; a save that is cancelled or fails keeps it.
       If ret = vbCancel Then
         Exit Sub
@@ -189,7 +188,7 @@ Public Class Form1
       Dim ret As MsgBoxResult
       ret = MsgBox("現在作業中の内容は変更されています。" & vbCrLf _
          & "変更内容を保存しますか？", _
-        MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
+        MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
       If ret = vbCancel Then
         e.Cancel = True
       Else
