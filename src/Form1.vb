@@ -216,8 +216,7 @@ Public Class Form1
   ''' </summary>
   Private Sub txtEdit_TextChanged(sender As Object, e As EventArgs) Handles txtEdit.TextChanged
     updateFlag = False
-    If fromOpenFlag = True Then
-    Else
+    If Not fromOpenFlag Then
       updateFlag = True
       changeCaption()
     End If
