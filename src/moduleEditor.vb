@@ -13,14 +13,12 @@ Module moduleEditor
     ''' <returns>戻り値:読み込みに成功するとFalse</returns>
     Public Function loadTextFile(ByVal pPath As String, ByRef rText As String) As Boolean
         Dim ret As Boolean
-        Dim objBuff As String
 
         ret = False
         Try
             ' Decodes as UTF-8 unless a byte order mark names another encoding.
             Using objReader As New System.IO.StreamReader(pPath)
-                objBuff = objReader.ReadToEnd()
-                rText = objBuff
+                rText = objReader.ReadToEnd()
             End Using
         Catch ex As Exception
             ' Failure returns True and success returns False, the reverse of a usual success flag;
